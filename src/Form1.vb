@@ -39,8 +39,8 @@ Public Class Form1
 
         Next
 
-        ' Throws when the table has no rows, because index 0 does not exist.
-        eintragauswahl.Text = eintragauswahl.Items.Item(0)
+        ' An empty table leaves the list empty.
+        If eintragauswahl.Items.Count > 0 Then eintragauswahl.Text = eintragauswahl.Items.Item(0)
 
         ' Today's date is shown in the current culture's short date format, and that text is what
         ' the insert sends as Datum.
@@ -137,9 +137,8 @@ Public Class Form1
                 cmd.Parameters.AddWithValue("@P", P.Text)
                 cmd.Parameters.AddWithValue("@Beschreibung", beschreibung.Text)
                 ' Jet binds the ? markers by position and ignores the names, so this order must
-                ' match the SET list followed by the WHERE value. Only rows whose stored
-                ' Bezeichnung equals the list text plus one trailing space are changed.
-                cmd.Parameters.AddWithValue("@Auswahl", eintragauswahl.Text & " ")
+                ' match the SET list followed by the WHERE value, the selected title.
+                cmd.Parameters.AddWithValue("@Auswahl", eintragauswahl.Text)
                 cmd.ExecuteNonQuery()
 
                 MessageBox.Show("Noitz wurde bearbeitet")
@@ -180,7 +179,7 @@ Public Class Form1
         'CommandText festlegen
         accessCommand.CommandText =
             "DELETE ID, Beschreibung, Bezeichnung, Datum, P from Datensatz1 WHERE Bezeichnung =?"
-        accessCommand.Parameters.AddWithValue("@Bezeichnung", eintragauswahl.Text & " ")
+        accessCommand.Parameters.AddWithValue("@Bezeichnung", eintragauswahl.Text)
 
         Try
 
