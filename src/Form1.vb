@@ -59,9 +59,9 @@ Public Class Form1
 
         'Check
         If bezeichnung.Text = "" Then
-            ' With an empty Bezeichnung nothing is written, but the fields below are still cleared
-            ' and the list reloaded.
+            ' With an empty Bezeichnung nothing is written and the typed fields stay.
             MessageBox.Show("Bitte eine Bezeichnung eingeben")
+            Exit Sub
         Else
 
 
@@ -208,6 +208,8 @@ Public Class Form1
 
             MessageBox.Show("Noitz gelöscht")
 
+        Finally
+            accessConnection.Close()
         End Try
 
 
@@ -283,17 +285,19 @@ Public Class Form1
 
     ''' <summary>
     ''' SF starts at 0, so Größer first gives 5 pt and adds 5 on each click (5, 10, 15). Font sizes
-    ''' must be above 0, so here SF must be over 1 or the new Font call throws.
+    ''' must be above 0, so Kleiner does nothing until SF is over 1.
     ''' </summary>
     Private Sub KleinerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KleinerToolStripMenuItem.Click
 
-        'Auswahl als kleiner setzen und in Font übertragen (Liste)
-        smallFont = New Font(Me.Font.Name, SF - 1)
+        If SF > 1 Then
+            'Auswahl als kleiner setzen und in Font übertragen (Liste)
+            smallFont = New Font(Me.Font.Name, SF - 1)
 
-        'SF = Schriftgröße variable festlegen. (für den Toolstrip)
-        SF = smallFont.Size
+            'SF = Schriftgröße variable festlegen. (für den Toolstrip)
+            SF = smallFont.Size
 
-        beschreibung.Font = smallFont
+            beschreibung.Font = smallFont
+        End If
 
 
     End Sub
@@ -357,6 +361,8 @@ Public Class Form1
         Catch ex As Exception
 
 
+        Finally
+            accessConnection.Close()
         End Try
 
 

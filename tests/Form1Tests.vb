@@ -110,7 +110,7 @@ Public Class Form1Tests
             form.Button2.PerformClick()
             Assert.Equal({"Bitte eine Bezeichnung eingeben"}, dialogs.Messages)
             Assert.Empty(Notes())
-            Assert.Equal("", form.beschreibung.Text)
+            Assert.Equal("Milch", form.beschreibung.Text)
         End Using
     End Sub
 
