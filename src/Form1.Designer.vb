@@ -56,7 +56,7 @@ Partial Class Form1
         Me.Button6 = New System.Windows.Forms.Button()
         Me.beschreibung = New System.Windows.Forms.RichTextBox()
         Me.textmenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.AllesAuswählenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LeerenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DruckenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GrößerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.KleinerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -276,15 +276,15 @@ Partial Class Form1
         '
         'textmenu
         '
-        Me.textmenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AllesAuswählenToolStripMenuItem, Me.DruckenToolStripMenuItem, Me.GrößerToolStripMenuItem, Me.KleinerToolStripMenuItem})
+        Me.textmenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LeerenToolStripMenuItem, Me.DruckenToolStripMenuItem, Me.GrößerToolStripMenuItem, Me.KleinerToolStripMenuItem})
         Me.textmenu.Name = "textmenu"
         Me.textmenu.Size = New System.Drawing.Size(119, 92)
         '
-        'AllesAuswählenToolStripMenuItem
+        'LeerenToolStripMenuItem
         '
-        Me.AllesAuswählenToolStripMenuItem.Name = "AllesAuswählenToolStripMenuItem"
-        Me.AllesAuswählenToolStripMenuItem.Size = New System.Drawing.Size(118, 22)
-        Me.AllesAuswählenToolStripMenuItem.Text = "Leeren"
+        Me.LeerenToolStripMenuItem.Name = "LeerenToolStripMenuItem"
+        Me.LeerenToolStripMenuItem.Size = New System.Drawing.Size(118, 22)
+        Me.LeerenToolStripMenuItem.Text = "Leeren"
         '
         'DruckenToolStripMenuItem
         '
@@ -403,7 +403,7 @@ Partial Class Form1
     Friend WithEvents Button6 As System.Windows.Forms.Button
     Friend WithEvents beschreibung As System.Windows.Forms.RichTextBox
     Friend WithEvents textmenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents AllesAuswählenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LeerenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DruckenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument

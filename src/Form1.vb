@@ -231,7 +231,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub AllesAuswählenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AllesAuswählenToolStripMenuItem.Click
+    Private Sub LeerenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LeerenToolStripMenuItem.Click
         ' Clears only the description box. The stored note stays unchanged until Update.
         beschreibung.Text = ""
     End Sub

@@ -166,7 +166,7 @@ Public Class Form1Tests
     Public Sub LeerenClearsOnlyTheDescriptionBox()
         Sql(TwoNotes)
         Using form As Form1 = Started()
-            form.AllesAuswählenToolStripMenuItem.PerformClick()
+            form.LeerenToolStripMenuItem.PerformClick()
             Assert.Equal("", form.beschreibung.Text)
             Assert.Equal("Milch", Notes()(0).Split("|"c)(1))
         End Using
