@@ -52,11 +52,6 @@ Public Class Form1
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
 
-        'Daten zwischenspeichern
-        Dim strBezeichnung As String = bezeichnung.Text
-        Dim strBeschreibung As String = beschreibung.Text
-        Dim strDatum As String = datum.Text
-
         'Check
         If bezeichnung.Text = "" Then
             ' With an empty Bezeichnung nothing is written and the typed fields stay.
